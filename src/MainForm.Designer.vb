@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class MainForm
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     Friend WithEvents PlayNextFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PlayPreviousFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -45,4 +61,65 @@ Partial Class MainForm
     Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents PlayToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutJalleRaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AutoAdvanceToNextFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ControlPanel As System.Windows.Forms.Panel
+    Friend WithEvents CustomizeColorsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DoNotAutoPlayFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DurationLabel As System.Windows.Forms.Label
+    Friend WithEvents ExitToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileInfoGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FolderLabel As System.Windows.Forms.Label
+    Friend WithEvents HelpMeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MainColorDialog As System.Windows.Forms.ColorDialog
+    Friend WithEvents MainSplitContainer As System.Windows.Forms.SplitContainer
+    Friend WithEvents MainToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents MinimizeToNotificationAreaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MuteButton As System.Windows.Forms.Button
+    Friend WithEvents NewPlayerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NextButton As System.Windows.Forms.PictureBox
+    Friend WithEvents OpenFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenURLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlayButton As System.Windows.Forms.PictureBox
+    Friend WithEvents PlayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlayWhichFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlaybackToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlayerMenuStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents PlaylistContextMenuStrip As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents PreviousButton As System.Windows.Forms.PictureBox
+    Friend WithEvents PreviousToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrimaryTextColorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents QuickOpenButton As System.Windows.Forms.PictureBox
+    Friend WithEvents RefreshToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RepeatCurrentFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveFileAsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SecondaryTextColorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeekBar As EConTech.Windows.MACUI.MACTrackBar
+    Friend WithEvents SeekBarPanel As System.Windows.Forms.Panel
+    Friend WithEvents SelectCurrentFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowAllFilesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowHelpBalloonToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShuffleMediaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SmartPlaylist As Microsoft.VisualBasic.Compatibility.VB6.FileListBox
+    Friend WithEvents StopToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TimeLeftLabel As System.Windows.Forms.Label
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents VolumeBar As EConTech.Windows.MACUI.MACTrackBar
+    Friend WithEvents VolumePanel As System.Windows.Forms.Panel
+    Friend WithEvents VolumeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VolumeToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VolumeToolStripTextBox As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents VolumeToolStripTextBox1 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents WhenPlayingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class
