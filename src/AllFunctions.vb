@@ -103,13 +103,14 @@ ebu:    If strNewString.EndsWith(" ") = True Then
 
     Function GetFolderName(ByVal strLocation As String) As String '''Get's the FolderName
         If System.IO.Path.HasExtension(strLocation) = True Then
-            ' Cuts the extension and then the file name. "C:\Music\Album\song.mp3" gives "Album".
+            ' Cuts the extension and then the file name. "C:\Music\Album\song.mp3" gives "Album"; the
+            ' separator is the system's, "\" on Windows and "/" elsewhere.
             strLocation = strLocation.Remove(strLocation.LastIndexOf("."), strLocation.Length - strLocation.LastIndexOf("."))
-            strLocation = strLocation.Remove(strLocation.LastIndexOf("\"), strLocation.Length - strLocation.LastIndexOf("\"))
-            Return strLocation.Remove(0, strLocation.LastIndexOf("\") + 1)
+            strLocation = strLocation.Remove(strLocation.LastIndexOf(System.IO.Path.DirectorySeparatorChar), strLocation.Length - strLocation.LastIndexOf(System.IO.Path.DirectorySeparatorChar))
+            Return strLocation.Remove(0, strLocation.LastIndexOf(System.IO.Path.DirectorySeparatorChar) + 1)
         Else
-            ' With no backslash, LastIndexOf returns -1 and Remove throws.
-            Return strLocation.Remove(0, strLocation.LastIndexOf("\"))
+            ' With no separator, LastIndexOf returns -1 and Remove throws.
+            Return strLocation.Remove(0, strLocation.LastIndexOf(System.IO.Path.DirectorySeparatorChar))
         End If
     End Function
 

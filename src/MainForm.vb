@@ -1052,4 +1052,371 @@ Partial Public Class MainForm
 
 #End Region
 
+    ' The media file types that the open dialog offers and the playlist lists.
+    Const MediaPattern As String = "*.mp3;*.wma;*.wav;*.mid;*.midi;*.aif;*.aiff;*.au;*.snd;*.m4a;*.wmv;*.asf;*.avi;*.mpg;*.mpeg;*.mp4"
+    ' Seconds that Fast Forward and Fast Reverse move.
+    Const SeekStep As Double = 5
+    Dim Shuffler As New Random
+
+    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        SmartPlaylist.Pattern = MediaPattern
+        VolumeBar_ValueChanged(Nothing, Nothing)
+        UseDefaultMediaSizeToolStripMenuItem_CheckedChanged(Nothing, Nothing)
+        UpdatePlayButton(Nothing, Nothing)
+        SeekButtons_EnabledChanged(Nothing, Nothing)
+    End Sub
+
+    Private Sub MainForm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        ' The keys that the menu items only display.
+        Dim item As ToolStripMenuItem
+        Select Case e.KeyData
+            Case Keys.Space : item = PlayToolStripMenuItem
+            Case Keys.Right : item = FastForwardToolStripMenuItem
+            Case Keys.Left : item = FastReverseToolStripMenuItem
+            Case Keys.Enter : item = FullScreenToolStripMenuItem
+            Case Else : Return
+        End Select
+        If item.Enabled Then item.PerformClick()
+        e.Handled = True
+    End Sub
+
+    ' Plays a local file or an address, and shows it in the labels, the playlist and the menus.
+    Private Sub LoadMedia(ByVal url As String)
+        WMP.URL = url
+        MP3TitleLabel.Text = WMP.currentMedia.getItemInfo("Title")
+        If MP3TitleLabel.Text = String.Empty Then MP3TitleLabel.Text = AllFunctions.ConvertHTML(url)
+        MP3ArtistLabel.Text = WMP.currentMedia.getItemInfo("Author")
+        TitleToolStripMenuItem.Text = " " & MP3TitleLabel.Text
+        ArtistToolStripMenuItem.Text = " " & MP3ArtistLabel.Text
+        If System.IO.File.Exists(url) Then
+            FolderLabel.Text = AllFunctions.GetFolderName(url)
+            SmartPlaylist.Path = System.IO.Path.GetDirectoryName(url)
+        Else
+            FolderLabel.Text = AllFunctions.GetFileLocation(url)
+            SmartPlaylist.Path = String.Empty
+        End If
+        SelectCurrentFile(Nothing, Nothing)
+        SaveFileAsToolStripMenuItem.Enabled = (AllFunctions.GetFileLocation(url) = "Internet")
+        For Each item As Object In New Object() {FullScreenToolStripMenuItem, ShowMusicInfoToolStripMenuItem, PlayToolStripMenuItem, StopToolStripMenuItem, _
+                                                 FastForwardToolStripMenuItem, FastReverseToolStripMenuItem, ReplayFileToolStripMenuItem, JumpToSpecificTimeToolStripMenuItem, _
+                                                 PlayToolStripMenuItem1, StopToolStripMenuItem1, NextButton, PreviousButton, SeekBar}
+            item.Enabled = True
+        Next
+        DurationTimer.Start()
+    End Sub
+
+    ' The playing file's place in the playlist, or -1 where it is not listed.
+    Private Function CurrentIndex() As Integer
+        Return SmartPlaylist.Items.IndexOf(System.IO.Path.GetFileName(WMP.URL))
+    End Function
+
+    Private Sub PlayListed(ByVal index As Integer)
+        LoadMedia(System.IO.Path.Combine(SmartPlaylist.Path, SmartPlaylist.Items(index)))
+    End Sub
+
+    Private Sub OpenFileToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenFileToolStripMenuItem.Click, QuickOpenButton.Click
+        Using OpenMediaDialog As New OpenFileDialog
+            OpenMediaDialog.Title = "Open Media File"
+            OpenMediaDialog.Filter = "Media Files|" & MediaPattern & "|All Files (*.*)|*.*"
+            If OpenMediaDialog.ShowDialog = Windows.Forms.DialogResult.OK Then LoadMedia(OpenMediaDialog.FileName)
+        End Using
+    End Sub
+
+    Private Sub OpenURLToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenURLToolStripMenuItem.Click
+        Dim address As String = InputBox("Type the address of the media to play:", "Open URL")
+        If address <> String.Empty Then LoadMedia(address)
+    End Sub
+
+    Private Sub SaveFileAsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveFileAsToolStripMenuItem.Click
+        Using saver As New DownloadForm
+            saver.ShowDialog(Me)
+        End Using
+    End Sub
+
+    Private Sub PlayToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PlayToolStripMenuItem.Click, PlayToolStripMenuItem1.Click, PlayButton.Click
+        If WMP.playState = WMPLib.WMPPlayState.wmppsPlaying Then
+            WMP.Ctlcontrols.pause()
+        Else
+            WMP.Ctlcontrols.play()
+        End If
+    End Sub
+
+    Private Sub StopToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles StopToolStripMenuItem.Click, StopToolStripMenuItem1.Click
+        WMP.Ctlcontrols.stop()
+    End Sub
+
+    Private Sub WMP_PlayStateChange(ByVal sender As Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent) Handles WMP.PlayStateChange
+        ' "wmppsPlaying" is shown as "Playing".
+        StatusLabel.Text = CType(e.newState, WMPLib.WMPPlayState).ToString.Substring(5)
+        PlayToolStripMenuItem.Text = If(e.newState = WMPLib.WMPPlayState.wmppsPlaying, "&Pause", "&Play")
+        PlayToolStripMenuItem1.Text = PlayToolStripMenuItem.Text
+        UpdatePlayButton(Nothing, Nothing)
+        UpdateTopMost()
+        If e.newState = WMPLib.WMPPlayState.wmppsMediaEnded Then
+            ' The file order decides what plays next.
+            If AutoAdvanceToNextFileToolStripMenuItem.Checked And CurrentIndex() + 1 < SmartPlaylist.Items.Count Then
+                PlayListed(CurrentIndex() + 1)
+            ElseIf ShuffleMediaToolStripMenuItem.Checked And SmartPlaylist.Items.Count > 0 Then
+                PlayListed(Shuffler.Next(SmartPlaylist.Items.Count))
+            ElseIf RepeatCurrentFileToolStripMenuItem.Checked Then
+                ReplayFileToolStripMenuItem_Click(Nothing, Nothing)
+            End If
+        End If
+    End Sub
+
+    Private Sub StatusLabel_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles StatusLabel.TextChanged
+        ' The status mark: lit while playing, plain while media is loaded, and dimmed otherwise.
+        Select Case StatusLabel.Text
+            Case "Playing"
+                StatusLabel.Image = Gears.BuffImage.Image
+            Case "Paused", "Stopped", "MediaEnded", "Transitioning"
+                StatusLabel.Image = Gears.DefaultBuffImage.Image
+            Case Else
+                StatusLabel.Image = Gears.DisabledDotPicBox.Image
+        End Select
+    End Sub
+
+    Private Sub UpdatePlayButton(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PlayButton.MouseUp
+        If WMP.URL = String.Empty Then
+            PlayButton.Image = Gears.DisabledPlay.Image
+        ElseIf WMP.playState = WMPLib.WMPPlayState.wmppsPlaying Then
+            PlayButton.Image = Gears.NormalPause.Image
+        Else
+            PlayButton.Image = Gears.NormalPlay.Image
+        End If
+    End Sub
+
+    Private Sub PlayButton_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PlayButton.MouseDown
+        If WMP.URL = String.Empty Then Return
+        PlayButton.Image = If(WMP.playState = WMPLib.WMPPlayState.wmppsPlaying, Gears.MDownPause.Image, Gears.MDownPlay.Image)
+    End Sub
+
+    Private Sub SmartPlaylist_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SmartPlaylist.SelectedIndexChanged
+        If SmartPlaylist.SelectedIndex >= 0 And SmartPlaylist.SelectedIndex <> CurrentIndex() Then PlayListed(SmartPlaylist.SelectedIndex)
+    End Sub
+
+    Private Sub PlayNextFileToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PlayNextFileToolStripMenuItem.Click, NextToolStripMenuItem.Click
+        PlayListed(CurrentIndex() + 1)
+    End Sub
+
+    Private Sub PlayPreviousFileToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PlayPreviousFileToolStripMenuItem.Click, PreviousToolStripMenuItem.Click
+        PlayListed(CurrentIndex() - 1)
+    End Sub
+
+    ' Selects the playing file, and shows its place and whether it has neighbours.
+    Private Sub SelectCurrentFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectCurrentFileToolStripMenuItem.Click, SelectCurrentFileToolStripMenuItem1.Click
+        Dim index As Integer = CurrentIndex()
+        SmartPlaylist.SelectedIndex = index
+        FileIndexLabel.Text = "File " & (index + 1) & " of " & SmartPlaylist.Items.Count
+        PlayNextFileToolStripMenuItem.Enabled = index + 1 < SmartPlaylist.Items.Count
+        NextToolStripMenuItem.Enabled = PlayNextFileToolStripMenuItem.Enabled
+        PlayPreviousFileToolStripMenuItem.Enabled = index > 0
+        PreviousToolStripMenuItem.Enabled = PlayPreviousFileToolStripMenuItem.Enabled
+    End Sub
+
+    Private Sub ShowAllFilesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowAllFilesToolStripMenuItem.Click, ShowAllFilesToolStripMenuItem1.Click
+        Dim showAll As Boolean = CType(sender, ToolStripMenuItem).Checked
+        ShowAllFilesToolStripMenuItem.Checked = showAll
+        ShowAllFilesToolStripMenuItem1.Checked = showAll
+        SmartPlaylist.Pattern = If(showAll, "*.*", MediaPattern)
+        SelectCurrentFile(Nothing, Nothing)
+    End Sub
+
+    Private Sub RefreshToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RefreshToolStripMenuItem.Click, RefreshToolStripMenuItem1.Click
+        SmartPlaylist.Refresh()
+        SelectCurrentFile(Nothing, Nothing)
+    End Sub
+
+    Private Sub ChangeFontToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChangeFontToolStripMenuItem.Click
+        Using PlaylistFontDialog As New FontDialog
+            PlaylistFontDialog.Font = SmartPlaylist.Font
+            If PlaylistFontDialog.ShowDialog = Windows.Forms.DialogResult.OK Then SmartPlaylist.Font = PlaylistFontDialog.Font
+        End Using
+    End Sub
+
+    Private Sub FileOrder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AutoAdvanceToNextFileToolStripMenuItem.Click, ShuffleMediaToolStripMenuItem.Click, RepeatCurrentFileToolStripMenuItem.Click, DoNotAutoPlayFileToolStripMenuItem.Click
+        For Each item As ToolStripMenuItem In New ToolStripMenuItem() {AutoAdvanceToNextFileToolStripMenuItem, ShuffleMediaToolStripMenuItem, RepeatCurrentFileToolStripMenuItem, DoNotAutoPlayFileToolStripMenuItem}
+            item.Checked = item Is sender
+        Next
+    End Sub
+
+    Private Sub DurationTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DurationTimer.Tick
+        Dim position As Double = WMP.Ctlcontrols.currentPosition
+        Dim duration As Double = WMP.currentMedia.duration
+        If duration > 0 Then SeekBar.Value = CInt(position / duration * SeekBar.Maximum)
+        DurationLabel.Text = AllFunctions.RemoveZero(AllFunctions.ConvertToTime(position))
+        TimeLeftLabel.Text = "-" & AllFunctions.RemoveZero(AllFunctions.ConvertToTime(Math.Max(0, duration - position)))
+        NowPlayingToolStripMenuItem.Text = "Now Playing (" & DurationLabel.Text & ")"
+    End Sub
+
+    ' Only a move by hand raises Scroll, so the timer's own moves of the bar do not seek.
+    Private Sub SeekBar_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles SeekBar.Scroll
+        WMP.Ctlcontrols.currentPosition = SeekBar.Value / SeekBar.Maximum * WMP.currentMedia.duration
+        DurationTimer_Tick(Nothing, Nothing)
+    End Sub
+
+    ' Moves the playing position, never before the start or past the end.
+    Private Sub MoveBy(ByVal seconds As Double)
+        Dim target As Double = Math.Max(0, WMP.Ctlcontrols.currentPosition + seconds)
+        If WMP.currentMedia.duration > 0 Then target = Math.Min(target, WMP.currentMedia.duration)
+        WMP.Ctlcontrols.currentPosition = target
+        DurationTimer_Tick(Nothing, Nothing)
+    End Sub
+
+    Private Sub FastForwardToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FastForwardToolStripMenuItem.Click, NextButton.Click
+        MoveBy(SeekStep)
+    End Sub
+
+    Private Sub FastReverseToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FastReverseToolStripMenuItem.Click, PreviousButton.Click
+        MoveBy(-SeekStep)
+    End Sub
+
+    Private Sub SeekButtons_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NextButton.EnabledChanged, PreviousButton.EnabledChanged, NextButton.MouseUp, PreviousButton.MouseUp
+        NextButton.Image = If(NextButton.Enabled, Gears.FEnabledImg.Image, Gears.FDisabledImg.Image)
+        PreviousButton.Image = If(PreviousButton.Enabled, Gears.REnabledImg.Image, Gears.RDisabledImg.Image)
+    End Sub
+
+    Private Sub SeekButtons_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NextButton.MouseDown, PreviousButton.MouseDown
+        If sender Is NextButton Then
+            NextButton.Image = Gears.MDownForward.Image
+        Else
+            PreviousButton.Image = Gears.MDownPrevious.Image
+        End If
+    End Sub
+
+    Private Sub ReplayFileToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReplayFileToolStripMenuItem.Click
+        WMP.Ctlcontrols.currentPosition = 0
+        WMP.Ctlcontrols.play()
+    End Sub
+
+    Private Sub JumpToSpecificTimeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles JumpToSpecificTimeToolStripMenuItem.Click
+        Dim answer As String = InputBox("Type the time to jump to, as hours:minutes:seconds, minutes:seconds or seconds:", "Jump To Specific Time")
+        If answer = String.Empty Then Return
+        Dim parts() As String = answer.Split(":"c)
+        Dim seconds As Double = 0
+        For Each part As String In parts
+            If Not IsNumeric(part) Or parts.Length > 3 Then
+                MessageBox.Show("""" & answer & """ is not a time.", "Jump To Specific Time", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Return
+            End If
+            seconds = seconds * 60 + CDbl(part)
+        Next
+        If seconds < 0 Or (WMP.currentMedia.duration > 0 And seconds > WMP.currentMedia.duration) Then
+            MessageBox.Show(answer & " is not within the media, which is " & AllFunctions.RemoveZero(AllFunctions.ConvertToTime(WMP.currentMedia.duration)) & " long.", "Jump To Specific Time", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            Return
+        End If
+        WMP.Ctlcontrols.currentPosition = seconds
+        DurationTimer_Tick(Nothing, Nothing)
+    End Sub
+
+    Private Sub VolumeBar_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles VolumeBar.ValueChanged
+        WMP.settings.volume = VolumeBar.Value
+        VolumeToolStripTextBox.Text = CStr(VolumeBar.Value)
+        VolumeToolStripTextBox1.Text = CStr(VolumeBar.Value)
+    End Sub
+
+    ' Enter sets a volume from 0 to 100; anything else puts the current volume back.
+    Private Sub VolumeToolStripTextBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles VolumeToolStripTextBox.KeyDown, VolumeToolStripTextBox1.KeyDown
+        If e.KeyCode <> Keys.Enter Then Return
+        Dim box As ToolStripTextBox = sender
+        Dim volume As Integer
+        If Integer.TryParse(box.Text, volume) And volume >= 0 And volume <= 100 Then VolumeBar.Value = volume
+        box.Text = CStr(VolumeBar.Value)
+        e.SuppressKeyPress = True
+    End Sub
+
+    Private Sub MuteButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MuteButton.Click
+        WMP.settings.mute = Not WMP.settings.mute
+        MainToolTip.SetToolTip(MuteButton, If(WMP.settings.mute, "Unmute", "Mute"))
+    End Sub
+
+    Private Sub FullScreenToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FullScreenToolStripMenuItem.Click
+        WMP.fullScreen = True
+    End Sub
+
+    Private Sub UseDefaultMediaSizeToolStripMenuItem_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles UseDefaultMediaSizeToolStripMenuItem.CheckedChanged
+        WMP.stretchToFit = Not UseDefaultMediaSizeToolStripMenuItem.Checked
+    End Sub
+
+    Private Sub ShowMusicInfoToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowMusicInfoToolStripMenuItem.Click
+        Dim info As String = "Title: " & MP3TitleLabel.Text & vbNewLine & "Artist: " & MP3ArtistLabel.Text & vbNewLine & _
+                             "Length: " & AllFunctions.RemoveZero(AllFunctions.ConvertToTime(WMP.currentMedia.duration)) & vbNewLine & _
+                             "Location: " & AllFunctions.GetFileLocation(WMP.URL)
+        If System.IO.File.Exists(WMP.URL) Then
+            info &= vbNewLine & "File Size: " & AllFunctions.GetFileSize(WMP.URL, 2) & vbNewLine & "Folder: " & AllFunctions.GetFolderName(WMP.URL)
+        End If
+        MessageBox.Show(info, "Media Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub OnTop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AlwaysToolStripMenuItem.Click, WhenPlayingToolStripMenuItem.Click, NeverToolStripMenuItem.Click
+        For Each item As ToolStripMenuItem In New ToolStripMenuItem() {AlwaysToolStripMenuItem, WhenPlayingToolStripMenuItem, NeverToolStripMenuItem}
+            item.Checked = item Is sender
+        Next
+        UpdateTopMost()
+    End Sub
+
+    Private Sub UpdateTopMost()
+        TopMost = AlwaysToolStripMenuItem.Checked Or (WhenPlayingToolStripMenuItem.Checked And WMP.playState = WMPLib.WMPPlayState.wmppsPlaying)
+    End Sub
+
+    Private Sub MainForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        If WindowState = FormWindowState.Minimized And MinimizeToNotificationAreaToolStripMenuItem.Checked Then
+            Hide()
+            MainNotifyIcon.Visible = True
+        End If
+    End Sub
+
+    Private Sub ShowJalleRaToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowJalleRaToolStripMenuItem.Click, MainNotifyIcon.DoubleClick
+        Show()
+        WindowState = FormWindowState.Normal
+        MainNotifyIcon.Visible = False
+    End Sub
+
+    ' A NotifyIcon's text takes at most 63 characters.
+    Private Sub TitleToolStripMenuItem_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TitleToolStripMenuItem.TextChanged, ArtistToolStripMenuItem.TextChanged
+        MainNotifyIcon.Text = AllFunctions.AutoEllipsis(60, Trim(TitleToolStripMenuItem.Text) & " - " & Trim(ArtistToolStripMenuItem.Text))
+    End Sub
+
+    Private Sub TextColor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrimaryTextColorToolStripMenuItem.Click, SecondaryTextColorToolStripMenuItem.Click
+        MainColorDialog.Color = sender.ForeColor
+        If MainColorDialog.ShowDialog <> Windows.Forms.DialogResult.OK Then Return
+        ' The texts that the designer draws in DeepSkyBlue (primary) or White (secondary).
+        Dim texts() As Object = New Object() {MP3TitleLabel, SmartPlaylist, DurationLabel, TimeLeftLabel, FileIndexLabel, SecondaryTextColorToolStripMenuItem}
+        If sender Is PrimaryTextColorToolStripMenuItem Then
+            texts = New Object() {FileToolStripMenuItem, ViewToolStripMenuItem, PlaybackToolStripMenuItem, OptionsToolStripMenuItem, HelpToolStripMenuItem, FolderLabel, StatusLabel, _
+                                  SelectCurrentFileToolStripMenuItem, ShowAllFilesToolStripMenuItem, RefreshToolStripMenuItem, PrimaryTextColorToolStripMenuItem}
+        End If
+        For Each text As Object In texts
+            text.ForeColor = MainColorDialog.Color
+        Next
+    End Sub
+
+    Private Sub ShowHelpBalloonToolStripMenuItem_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowHelpBalloonToolStripMenuItem.CheckedChanged
+        MainToolTip.Active = ShowHelpBalloonToolStripMenuItem.Checked
+    End Sub
+
+    Private Sub HelpMeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles HelpMeToolStripMenuItem.Click
+        MessageBox.Show("Open a file with File > Open File (Ctrl+O) or the button at the right, or an Internet address with File > Open URL (Ctrl+U)." & vbNewLine & _
+                        "The playlist lists the files in the playing file's folder: choose one to play it." & vbNewLine & vbNewLine & _
+                        "Space: play or pause (the middle button)" & vbNewLine & "Ctrl+S: stop" & vbNewLine & _
+                        "Right / Left: fast forward / fast reverse (the buttons beside it)" & vbNewLine & _
+                        "Ctrl+Right / Ctrl+Left: next / previous file" & vbNewLine & "Ctrl+R: replay file" & vbNewLine & _
+                        "Ctrl+J: jump to a time" & vbNewLine & "Enter: full screen" & vbNewLine & "Ctrl+Shift+P: media info" & vbNewLine & _
+                        "Ctrl+Shift+S: save Internet media" & vbNewLine & "Ctrl+N: new player" & vbNewLine & vbNewLine & _
+                        "The bar below the picture seeks; the bar beside it and the button above it set and mute the volume.", _
+                        "Help", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub AboutJalleRaToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AboutJalleRaToolStripMenuItem.Click
+        MessageBox.Show("ZalmeRix Player" & vbNewLine & "Version " & My.Application.Info.Version.ToString, "About ZalmeRix Player", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub NewPlayerToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NewPlayerToolStripMenuItem.Click
+        Process.Start(Application.ExecutablePath)
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click, ExitToolStripMenuItem1.Click
+        Me.Close()
+    End Sub
+
 End Class

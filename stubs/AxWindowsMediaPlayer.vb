@@ -157,7 +157,7 @@ Namespace AxWMPLib
                     Using file As TagLib.File = TagLib.File.Create(url)
                         duration = file.Properties.Duration.TotalSeconds
                         Info("Title") = file.Tag.Title
-                        Info("Author") = file.Tag.FirstPerformer
+                        Info("Author") = If(file.Tag.FirstPerformer, file.Tag.FirstAlbumArtist)
                     End Using
                 Catch ex As Exception
                     ' Not media that TagLib reads: no length and no tags, as for an address.
