@@ -10,6 +10,7 @@ Public Class App
     Private ReadOnly Runner As Thread
     Public ReadOnly Main As JalleRa.MainForm
     Private Failure As Exception
+    Private Busy As Boolean
 
     Public Sub New()
         Runner = New Thread(Sub()
@@ -49,8 +50,28 @@ Public Class App
 
     ' Starts an action that opens a modal window, and returns that window once it shows.
     Public Function Modal(ByVal action As Action, ByVal title As String) As Form
-        Main.BeginInvoke(action)
+        Busy = True
+        Main.BeginInvoke(Sub()
+                             Try
+                                 action()
+                             Finally
+                                 Busy = False
+                             End Try
+                         End Sub)
+        Return Window(title)
+    End Function
+
+    ' Waits for a window with the title to show.
+    Public Shared Function Window(ByVal title As String) As Form
         Return WaitFor(Function() Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Text = title AndAlso f.Visible))
+    End Function
+
+    ' Waits for a message box with the title, closes it, and returns its text.
+    Public Shared Function Dismiss(ByVal title As String) As String
+        Dim box As Form = Window(title)
+        Dim text As String = Message(box)
+        box.Invoke(Sub() box.Close())
+        Return text
     End Function
 
     ' Types the text (unless Nothing) into the window's text box or file name box, then presses the
@@ -85,7 +106,12 @@ Public Class App
     ' Opens a file through File > Open File and its dialog.
     Public Sub Open(ByVal path As String)
         Answer(Modal(Sub() Main.OpenFileToolStripMenuItem.PerformClick(), "Open Media File"), path, "Open")
-        Ui(Sub() Return)
+        Done()
+    End Sub
+
+    ' Waits until the action that Modal started has ended.
+    Public Sub Done()
+        WaitFor(Function() If(Busy, Nothing, ""))
     End Sub
 
     ' Waits up to ten seconds until the condition holds on the program's thread.

@@ -23,6 +23,7 @@ Public Class PlayerTests
                    End Sub)
             ' Cancel in the Quick Open button's dialog changes nothing.
             App.Answer(app.Modal(Sub() app.Raise(m.QuickOpenButton, "OnClick", EventArgs.Empty), "Open Media File"), Path.Combine(folder, "c.wav"), "Cancel")
+            app.Done()
             Assert.Equal(Path.Combine(folder, "b.wav"), app.Ui(Function() m.WMP.URL))
         End Using
     End Sub
