@@ -1412,7 +1412,7 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub NewPlayerToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NewPlayerToolStripMenuItem.Click
-        Process.Start(Application.ExecutablePath)
+        Process.Start(System.Reflection.Assembly.GetExecutingAssembly().Location)
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click, ExitToolStripMenuItem1.Click
