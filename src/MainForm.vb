@@ -1360,7 +1360,8 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub MainForm_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
-        If WindowState = FormWindowState.Minimized And MinimizeToNotificationAreaToolStripMenuItem.Checked Then
+        ' Once in the notification area, the window stays hidden until it is shown from there.
+        If WindowState = FormWindowState.Minimized And MinimizeToNotificationAreaToolStripMenuItem.Checked And Not MainNotifyIcon.Visible Then
             Hide()
             MainNotifyIcon.Visible = True
         End If

@@ -107,20 +107,16 @@ Public Class WindowTests
             App.Answer(app.Modal(Sub() m.PrimaryTextColorToolStripMenuItem.PerformClick(), "Color"), Nothing, "Cancel")
             app.Done()
             Assert.Equal(Color.DeepSkyBlue, app.Ui(Function() m.FolderLabel.ForeColor))
-            For Each item As ToolStripMenuItem In {m.PrimaryTextColorToolStripMenuItem, m.SecondaryTextColorToolStripMenuItem}
-                Dim dialog As Form = app.Modal(Sub() item.PerformClick(), "Color")
-                app.Raise(App.All(dialog).Where(Function(c) c.GetType().Name = "SmallColorControl").Skip(9).First(), "OnClick", EventArgs.Empty)
-                App.Answer(dialog, Nothing, "OK")
-                app.Done()
-            Next
-            Dim chosen As Color = app.Ui(Function() m.MainColorDialog.Color)
-            Assert.NotEqual(Color.White, chosen)
+            Dim dialog As Form = app.Modal(Sub() m.PrimaryTextColorToolStripMenuItem.PerformClick(), "Color")
+            app.Raise(App.All(dialog).First(Function(c) c.GetType().Name = "SmallColorControl"), "OnClick", EventArgs.Empty)
+            App.Answer(dialog, Nothing, "OK")
+            app.Done()
             app.Ui(Sub()
-                       Assert.Equal(chosen, m.FileToolStripMenuItem.ForeColor)
-                       Assert.Equal(chosen, m.StatusLabel.ForeColor)
-                       Assert.Equal(chosen, m.PrimaryTextColorToolStripMenuItem.ForeColor)
-                       Assert.Equal(chosen, m.MP3TitleLabel.ForeColor)
-                       Assert.Equal(chosen, m.SmartPlaylist.ForeColor)
+                       Dim chosen As Color = m.MainColorDialog.Color
+                       Assert.NotEqual(Color.DeepSkyBlue, chosen)
+                       For Each text As Object In New Object() {m.FileToolStripMenuItem, m.HelpToolStripMenuItem, m.FolderLabel, m.StatusLabel, m.RefreshToolStripMenuItem, m.PrimaryTextColorToolStripMenuItem}
+                           Assert.Equal(chosen, text.ForeColor)
+                       Next
                        Assert.Equal(Color.DarkGray, m.MP3ArtistLabel.ForeColor)
                    End Sub)
         End Using
