@@ -1243,7 +1243,7 @@ Partial Public Class MainForm
     Private Sub DurationTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DurationTimer.Tick
         Dim position As Double = WMP.Ctlcontrols.currentPosition
         Dim duration As Double = WMP.currentMedia.duration
-        If duration > 0 Then SeekBar.Value = CInt(position / duration * SeekBar.Maximum)
+        SeekBar.Value = If(duration > 0, CInt(position / duration * SeekBar.Maximum), 0)
         DurationLabel.Text = AllFunctions.RemoveZero(AllFunctions.ConvertToTime(position))
         TimeLeftLabel.Text = "-" & AllFunctions.RemoveZero(AllFunctions.ConvertToTime(Math.Max(0, duration - position)))
         NowPlayingToolStripMenuItem.Text = "Now Playing (" & DurationLabel.Text & ")"
@@ -1318,11 +1318,21 @@ Partial Public Class MainForm
     ' Enter sets a volume from 0 to 100; anything else puts the current volume back.
     Private Sub VolumeToolStripTextBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles VolumeToolStripTextBox.KeyDown, VolumeToolStripTextBox1.KeyDown
         If e.KeyCode <> Keys.Enter Then Return
+        VolumeToolStripTextBox_Click(sender, e)
+        e.SuppressKeyPress = True
+    End Sub
+
+    ' Under Mono the menu takes the Enter key itself and reports it as a click on the text box.
+    Private Sub VolumeToolStripTextBox_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VolumeToolStripTextBox.Click, VolumeToolStripTextBox1.Click
         Dim box As ToolStripTextBox = sender
         Dim volume As Integer
         If Integer.TryParse(box.Text, volume) And volume >= 0 And volume <= 100 Then VolumeBar.Value = volume
         box.Text = CStr(VolumeBar.Value)
-        e.SuppressKeyPress = True
+    End Sub
+
+    ' Under Mono a closed menu's text box keeps the keyboard, and the next Alt key then fails.
+    Private Sub VolumeToolStripMenuItem_DropDownClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles VolumeToolStripMenuItem.DropDownClosed, VolumeToolStripMenuItem1.DropDownClosed
+        Me.Focus()
     End Sub
 
     Private Sub MuteButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MuteButton.Click

@@ -27,6 +27,12 @@ Public Class WindowTests
                 Assert.Equal("30", app.Ui(Function() m.VolumeToolStripTextBox.Text))
                 Assert.Equal(30, app.Ui(Function() m.WMP.settings.volume))
             Next
+            ' Under Mono the menu turns Enter into a click on the text box.
+            app.Ui(Sub()
+                       m.VolumeToolStripTextBox.Text = "70"
+                       m.VolumeToolStripTextBox.PerformClick()
+                       Assert.Equal(70, m.VolumeBar.Value)
+                   End Sub)
             app.Ui(Sub() m.MuteButton.PerformClick())
             Assert.True(app.Ui(Function() m.WMP.settings.mute))
             Assert.Equal("Unmute", app.Ui(Function() m.MainToolTip.GetToolTip(m.MuteButton)))
