@@ -1414,7 +1414,7 @@ Partial Public Class MainForm
                         "Ctrl+Right / Ctrl+Left: next / previous file" & vbNewLine & "Ctrl+R: replay file" & vbNewLine & _
                         "Ctrl+J: jump to a time" & vbNewLine & "Enter: full screen" & vbNewLine & "Ctrl+Shift+P: media info" & vbNewLine & _
                         "Ctrl+Shift+S: save Internet media" & vbNewLine & "Ctrl+N: new player" & vbNewLine & vbNewLine & _
-                        "The bar below the picture seeks; the bar beside it and the button above it set and mute the volume.", _
+                        "The long bar seeks; the upright bar and the button above it set and mute the volume.", _
                         "Help", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
