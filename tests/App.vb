@@ -11,8 +11,11 @@ Public Class App
     Public ReadOnly Main As JalleRa.MainForm
     Private Failure As Exception
     Private Busy As Boolean
+    Private ReadOnly Stale() As Form
 
     Public Sub New()
+        ' Windows that earlier runs of the program left behind are not this run's.
+        Stale = Application.OpenForms.Cast(Of Form).ToArray()
         Runner = New Thread(Sub()
                                 Try
                                     GetType(JalleRa.MainForm).Assembly.EntryPoint.Invoke(Nothing, New Object() {New String() {}})
@@ -33,7 +36,12 @@ Public Class App
     Public Shared Function WaitFor(Of T)(ByVal find As Func(Of T)) As T
         Dim clock As Stopwatch = Stopwatch.StartNew()
         Do
-            Dim found As T = find()
+            Dim found As T = Nothing
+            Try
+                found = find()
+            Catch ex As InvalidOperationException
+                ' The program's thread changed the list of windows while it was read.
+            End Try
             If found IsNot Nothing Then Return found
             If clock.ElapsedMilliseconds > 10000 Then Throw New TimeoutException("Nothing came within ten seconds.")
             Thread.Sleep(50)
@@ -62,12 +70,12 @@ Public Class App
     End Function
 
     ' Waits for a window with the title to show.
-    Public Shared Function Window(ByVal title As String) As Form
-        Return WaitFor(Function() Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Text = title AndAlso f.Visible))
+    Public Function Window(ByVal title As String) As Form
+        Return WaitFor(Function() Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Text = title AndAlso f.Visible AndAlso Not Stale.Contains(f)))
     End Function
 
     ' Waits for a message box with the title, closes it, and returns its text.
-    Public Shared Function Dismiss(ByVal title As String) As String
+    Public Function Dismiss(ByVal title As String) As String
         Dim box As Form = Window(title)
         Dim text As String = Message(box)
         box.Invoke(Sub() box.Close())
@@ -127,6 +135,9 @@ Public Class App
     Public Sub Dispose() Implements IDisposable.Dispose
         If Runner.IsAlive Then
             Ui(Sub() Main.Close())
+            ' With many runs in one process, Mono now and then keeps a run's message loop going after
+            ' its window has closed (seen after downloads); the program alone exits, and the test
+            ' goes on.
             Runner.Join(10000)
         End If
     End Sub

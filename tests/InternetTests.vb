@@ -41,7 +41,7 @@ Public Class InternetTests
         Using server As New WebServer, app As New App
             server.Files("/my%20song.wav") = body
             Dim saver As JalleRa.DownloadForm = Download(app, server.Address & "my%20song.wav", target)
-            Assert.Equal("Successfully Downloaded!", App.Dismiss("Finished Downloading"))
+            Assert.Equal("Successfully Downloaded!", app.Dismiss("Finished Downloading"))
             Assert.Equal(body, File.ReadAllBytes(target))
             saver.Invoke(Sub()
                              Assert.Equal("Successfully Downloaded", saver.StatusLabel.Text)
@@ -67,7 +67,7 @@ Public Class InternetTests
             Dim saver As JalleRa.DownloadForm = Download(app, server.Address & "big.wav", target)
             App.WaitFor(Function() If(File.Exists(target) AndAlso New FileInfo(target).Length > 0, "", Nothing))
             saver.Invoke(Sub() saver.btnCancel.PerformClick())
-            Assert.Equal("Download Aborted", App.Dismiss("Aborted"))
+            Assert.Equal("Download Aborted", app.Dismiss("Aborted"))
             Assert.False(File.Exists(target))
             saver.Invoke(Sub() saver.CloseButton.PerformClick())
             app.Done()
@@ -79,8 +79,8 @@ Public Class InternetTests
         Dim target As String = Path.Combine(NewFolder(), "none.wav")
         Using server As New WebServer, app As New App
             Dim saver As JalleRa.DownloadForm = Download(app, server.Address & "none.wav", target)
-            Assert.Contains("File doesn't exist", App.Dismiss("Error"))
-            App.Dismiss("Aborted")
+            Assert.Contains("File doesn't exist", app.Dismiss("Error"))
+            app.Dismiss("Aborted")
             Assert.False(File.Exists(target))
             saver.Invoke(Sub() saver.CloseButton.PerformClick())
             app.Done()

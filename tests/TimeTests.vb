@@ -94,7 +94,7 @@ Public Class TimeTests
             Dim m As JalleRa.MainForm = Paused(app, 20)
             App.Answer(app.Modal(Sub() m.JumpToSpecificTimeToolStripMenuItem.PerformClick(), "Jump To Specific Time"), answer, "OK")
             If complains Then
-                Assert.Contains(answer, App.Dismiss("Jump To Specific Time"))
+                Assert.Contains(answer, app.Dismiss("Jump To Specific Time"))
             End If
             app.Done()
             Assert.Equal(position, app.Ui(Function() m.WMP.Ctlcontrols.currentPosition))

@@ -55,7 +55,7 @@ Public Class WindowTests
                        Assert.False(m.WMP.stretchToFit)
                    End Sub)
             app.Modal(Sub() m.ShowMusicInfoToolStripMenuItem.PerformClick(), "Media Info")
-            Dim info As String = App.Dismiss("Media Info")
+            Dim info As String = app.Dismiss("Media Info")
             For Each part As String In {"Title: Song", "Artist: Singer", "Length: 0:02", "Location: In This Computer", "File Size: 15.71 kB", "Folder: " & Path.GetFileName(folder)}
                 Assert.Contains(part, info)
             Next
@@ -135,9 +135,9 @@ Public Class WindowTests
             app.Ui(Sub() m.ShowHelpBalloonToolStripMenuItem.PerformClick())
             Assert.True(app.Ui(Function() m.MainToolTip.Active))
             app.Modal(Sub() m.HelpMeToolStripMenuItem.PerformClick(), "Help")
-            Assert.Contains("Space: play or pause", App.Dismiss("Help"))
+            Assert.Contains("Space: play or pause", app.Dismiss("Help"))
             app.Modal(Sub() m.AboutJalleRaToolStripMenuItem.PerformClick(), "About ZalmeRix Player")
-            Assert.Contains("Version 1.0.0.0", App.Dismiss("About ZalmeRix Player"))
+            Assert.Contains("Version 1.0.0.0", app.Dismiss("About ZalmeRix Player"))
         End Using
     End Sub
 
