@@ -10,7 +10,8 @@ Public Class App
     Private ReadOnly Runner As Thread
     Public ReadOnly Main As JalleRa.MainForm
     Private Failure As Exception
-    Private Busy As Boolean
+    ' How many of the actions that Modal started are still running.
+    Private Busy As Integer
     Private ReadOnly Stale() As Form
 
     Public Sub New()
@@ -28,7 +29,7 @@ Public Class App
         Runner.Start()
         Main = WaitFor(Function()
                            If Failure IsNot Nothing Then Throw New Exception("The program failed to start.", Failure)
-                           Return Application.OpenForms.OfType(Of JalleRa.MainForm).FirstOrDefault(Function(f) f.Visible)
+                           Return Application.OpenForms.OfType(Of JalleRa.MainForm).FirstOrDefault(Function(f) f.Visible AndAlso Not Stale.Contains(f))
                        End Function)
     End Sub
 
@@ -58,12 +59,12 @@ Public Class App
 
     ' Starts an action that opens a modal window, and returns that window once it shows.
     Public Function Modal(ByVal action As Action, ByVal title As String) As Form
-        Busy = True
+        Interlocked.Increment(Busy)
         Main.BeginInvoke(Sub()
                              Try
                                  action()
                              Finally
-                                 Busy = False
+                                 Interlocked.Decrement(Busy)
                              End Try
                          End Sub)
         Return Window(title)
@@ -78,7 +79,7 @@ Public Class App
     Public Function Dismiss(ByVal title As String) As String
         Dim box As Form = Window(title)
         Dim text As String = Message(box)
-        box.Invoke(Sub() box.Close())
+        CloseBy(box, Sub() box.Close())
         Return text
     End Function
 
@@ -88,8 +89,19 @@ Public Class App
         window.Invoke(Sub()
                           Dim box As Control = All(window).First(Function(c) TypeOf c Is TextBox OrElse (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown))
                           If text IsNot Nothing Then box.Text = text
-                          All(window).OfType(Of Button).First(Function(b) b.Text = button).PerformClick()
                       End Sub)
+        CloseBy(window, Sub() All(window).OfType(Of Button).First(Function(b) b.Text = button).PerformClick())
+    End Sub
+
+    ' Does the action on the window's thread until the window has closed: Mono now and then loses a
+    ' close that comes while a modal window is still opening.
+    Private Shared Sub CloseBy(ByVal window As Form, ByVal action As Action)
+        WaitFor(Function()
+                    If window.IsDisposed OrElse Not window.Visible Then Return ""
+                    window.Invoke(Sub() If window.Visible Then action())
+                    Thread.Sleep(100)
+                    Return Nothing
+                End Function)
     End Sub
 
     ' The text of a message box.
@@ -117,9 +129,9 @@ Public Class App
         Done()
     End Sub
 
-    ' Waits until the action that Modal started has ended.
+    ' Waits until the actions that Modal started have ended.
     Public Sub Done()
-        WaitFor(Function() If(Busy, Nothing, ""))
+        WaitFor(Function() If(Busy > 0, Nothing, ""))
     End Sub
 
     ' Waits up to ten seconds until the condition holds on the program's thread.
@@ -134,10 +146,13 @@ Public Class App
 
     Public Sub Dispose() Implements IDisposable.Dispose
         If Runner.IsAlive Then
+            ' The main window must close in the program's own message loop: Mono does not end the
+            ' program when it closes while a modal window's loop runs. So windows that a failed test
+            ' left open close first, the last opened first.
+            For Each window As Form In Application.OpenForms.Cast(Of Form).Reverse().Where(Function(f) f IsNot Main AndAlso Not Stale.Contains(f)).ToArray()
+                CloseBy(window, Sub() window.Close())
+            Next
             Ui(Sub() Main.Close())
-            ' With many runs in one process, Mono now and then keeps a run's message loop going after
-            ' its window has closed (seen after downloads); the program alone exits, and the test
-            ' goes on.
             Runner.Join(10000)
         End If
     End Sub
