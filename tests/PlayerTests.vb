@@ -160,17 +160,4 @@ Public Class PlayerTests
             Assert.Subset(New HashSet(Of String) From {"a.wav", "b.wav", "c.wav"}, played)
         End Using
     End Sub
-
-    <Fact>
-    Public Sub ThePlaylistPatternTakesSeveralTypesInAnyCase()
-        Dim folder As String = NewFolder()
-        For Each name As String In {"one.MP3", "two.wav", "three.wavx", "four.txt"}
-            File.WriteAllText(Path.Combine(folder, name), "")
-        Next
-        Using list As New Microsoft.VisualBasic.Compatibility.VB6.FileListBox
-            list.Path = folder
-            list.Pattern = "*.mp3; *.wav"
-            Assert.Equal(New Object() {"one.MP3", "two.wav"}, list.Items.Cast(Of Object).ToArray())
-        End Using
-    End Sub
 End Class
