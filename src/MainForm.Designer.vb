@@ -8,6 +8,11 @@ Partial Class MainForm
         Try
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
+                ' Mono's NotifyIcon leaves the container out, and the volume boxes stand in menus outside the
+                ' form; left to the finalizer, they fail once the message loop has ended.
+                MainNotifyIcon.Dispose()
+                VolumeToolStripTextBox.Dispose()
+                VolumeToolStripTextBox1.Dispose()
             End If
         Finally
             MyBase.Dispose(disposing)
