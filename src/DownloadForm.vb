@@ -23,7 +23,7 @@ Public Class DownloadForm
     Public Sub ChangeTexts(ByVal length As Long, ByVal position As Integer, ByVal percent As Integer, ByVal speed As Double)
         FileSizeLabel.Text = Math.Round(length / 1024, 2) & " KB"
         DownloadBox.Text = FileURL
-        StatusLabel.Text = Math.Round(position / 1024, 2) & " KB of " & Math.Round(length / 1024, 2) & "KB (" & DownloadProgressBar.Value & "%)"
+        StatusLabel.Text = Math.Round(position / 1024, 2) & " KB of " & Math.Round(length / 1024, 2) & "KB (" & percent & "%)"
         If speed = -1 Then
             DownSpeedBox.Text = "(calculating speed...)"
         Else
@@ -54,9 +54,11 @@ Public Class DownloadForm
     End Sub
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        ' The response and the file are declared here so that the Catch below can close them.
+        Dim myResponse As HttpWebResponse = Nothing
+        Dim writer As FileStream = Nothing
         Try
             Dim myRequest As HttpWebRequest
-            Dim myResponse As HttpWebResponse
             Try
                 myRequest = WebRequest.Create(FileURL.ToString)
                 myResponse = myRequest.GetResponse
@@ -75,7 +77,7 @@ Public Class DownloadForm
             Me.Invoke(ctSafe, totalLength, 0, 0, 0)
 
             ' FileMode.Create replaces any existing file at the chosen path.
-            Dim writer As New FileStream(whereToSave, FileMode.Create)
+            writer = New FileStream(whereToSave, FileMode.Create)
 
             Dim byteCheck As New Stopwatch
 
@@ -85,6 +87,7 @@ Public Class DownloadForm
             ' "(calculating speed...)" for it.
             Dim lastSpeed As Double = -1
             Dim speedOutOf As Integer = 0
+            Dim speedBytes As Long = 0
 
             Do While Not BackgroundWorker1.CancellationPending
                 byteCheck.Start()
@@ -92,22 +95,27 @@ Public Class DownloadForm
                 Dim bytesDown As Integer = myResponse.GetResponseStream.Read(buffer, 0, 4096)
                 downloaded += bytesDown
                 ' CLng keeps downloaded * 100 from overflowing Integer once more than about 21 MB
-                ' has arrived. For example, 1048576 of 4194304 bytes gives 25.
-                percent = Math.Round(CLng(downloaded) * 100 / totalLength)
+                ' has arrived. For example, 1048576 of 4194304 bytes gives 25. A server that sends no
+                ' length (-1) or a length of 0 leaves the percentage at 0.
+                If totalLength > 0 Then percent = Math.Round(CLng(downloaded) * 100 / totalLength)
                 ' This update is sent before the end-of-stream check so the last call still
                 ' reports the full byte count.
                 Me.Invoke(ctSafe, totalLength, downloaded, percent, lastSpeed)
-                ' Read returns 0 only at the end of the response stream.
+                ' Read returns 0 at the end of the response stream, and also when the connection
+                ' drops before the length that the server sent has arrived.
+                If bytesDown = 0 And downloaded < totalLength Then Throw New IOException("The connection closed before the whole file had arrived.")
                 If bytesDown = 0 Then Exit Do
                 writer.Write(buffer, 0, bytesDown)
+                speedBytes += bytesDown
                 byteCheck.Stop()
                 speedOutOf += 1
                 If speedOutOf >= 5 Then 'calculate the speed only 1 time out of 5
-                    ' The 20480 is five reads of the 4096-byte buffer, and the stopwatch has run
-                    ' only across those five read-and-write passes. Speed is in bytes per second,
-                    ' so five reads in 250 ms give 20480 / 0.25 = 81920 B/s, shown as 80 KB/s.
-                    lastSpeed = 20480 / (byteCheck.ElapsedMilliseconds / 1000)
+                    ' speedBytes counts what the five reads brought, and the stopwatch has run only
+                    ' across those five passes. Speed is in bytes per second, so 20480 bytes in
+                    ' 250 ms give 20480 / 0.25 = 81920 B/s, shown as 80 KB/s.
+                    lastSpeed = speedBytes / byteCheck.Elapsed.TotalSeconds
                     byteCheck.Reset()
+                    speedBytes = 0
                     speedOutOf = 0
                 End If
             Loop
@@ -115,8 +123,8 @@ Public Class DownloadForm
             myResponse.GetResponseStream.Close()
             writer.Close()
 
-            ' The loop ends either at end of stream or on cancellation. Only a cancelled download
-            ' has its partial file deleted.
+            ' The loop ends either at end of stream or on cancellation. A cancelled download has
+            ' its partial file deleted here, and a failed one in the Catch below.
             If BackgroundWorker1.CancellationPending Then
                 File.Delete(whereToSave)
                 Dim DelegateDownloadComplete As New DownloadCompleteSafe(AddressOf DownloadComplete)
@@ -127,7 +135,15 @@ Public Class DownloadForm
             Dim DelegateDownloadComplete2 As New DownloadCompleteSafe(AddressOf DownloadComplete)
             Me.Invoke(DelegateDownloadComplete2, False)
         Catch ex As Exception
+            ' A file still open for writing is a part file: it is closed and deleted, as on a cancel.
+            If writer IsNot Nothing AndAlso writer.CanWrite Then
+                writer.Close()
+                File.Delete(whereToSave)
+            End If
+            If myResponse IsNot Nothing Then myResponse.Close()
             MessageBox.Show("An unexpected error occured while downloading the requested media!" & vbNewLine & "(Advanced Info: " & ex.Message & ")", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ' As with a failed request, the download ends as cancelled so the buttons are reset.
+            Me.Invoke(New DownloadCompleteSafe(AddressOf DownloadComplete), True)
         End Try
     End Sub
 
@@ -163,6 +179,11 @@ Public Class DownloadForm
     Private Sub CloseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseButton.Click
         BackgroundWorker1.CancelAsync()
         BackgroundWorker1.Dispose()
+        ' A running download is let end first, deleting its part file, as it still updates this form.
+        ' Its button stays disabled until DownloadComplete runs.
+        Do While btnDownload.Enabled = False
+            Application.DoEvents()
+        Loop
         ' This is re-enabled so that FormClosing does not block the Close below.
         btnDownload.Enabled = True
         Me.Close()

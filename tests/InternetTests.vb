@@ -55,31 +55,53 @@ Public Class InternetTests
             Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(f) f.Text = "Error Opening Folder")
             saver.Invoke(Sub() saver.CloseButton.PerformClick())
             app.Done()
+            ' A server that sends no length is downloaded whole as well.
+            server.Chunked = True
+            saver = Download(app, server.Address & "my%20song.wav", target & "2")
+            Assert.Equal("Successfully Downloaded!", app.Dismiss("Finished Downloading"))
+            Assert.Equal(body, File.ReadAllBytes(target & "2"))
+            saver.Invoke(Sub() saver.CloseButton.PerformClick())
+            app.Done()
         End Using
     End Sub
 
-    <Fact>
-    Public Sub CancelDeletesThePartFile()
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub CancelOrCloseDeletesThePartFile(ByVal closes As Boolean)
         Dim target As String = Path.Combine(NewFolder(), "part.wav")
         Using server As New WebServer, app As New App
             server.Files("/big.wav") = New Byte(3000000) {}
             server.Slow = True
             Dim saver As JalleRa.DownloadForm = Download(app, server.Address & "big.wav", target)
             App.WaitFor(Function() If(File.Exists(target) AndAlso New FileInfo(target).Length > 0, "", Nothing))
-            saver.Invoke(Sub() saver.btnCancel.PerformClick())
+            If closes Then
+                ' Close cancels the download, lets it end, and then closes the window. Under Mono
+                ' the button's DialogResult first asks the window to close, which it refuses.
+                saver.BeginInvoke(Sub() saver.CloseButton.PerformClick())
+                Assert.Contains("cancel the current download", app.Dismiss("Error"))
+            Else
+                saver.Invoke(Sub() saver.btnCancel.PerformClick())
+            End If
             Assert.Equal("Download Aborted", app.Dismiss("Aborted"))
             Assert.False(File.Exists(target))
-            saver.Invoke(Sub() saver.CloseButton.PerformClick())
+            If Not closes Then saver.Invoke(Sub() saver.CloseButton.PerformClick())
             app.Done()
+            Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(f) f.Text = "Error")
         End Using
     End Sub
 
-    <Fact>
-    Public Sub AnAddressThatDoesNotExistShowsTheDownloadError()
-        Dim target As String = Path.Combine(NewFolder(), "none.wav")
+    ' An address that does not exist, or a server that drops the connection halfway.
+    <Theory>
+    <InlineData(False, "File doesn't exist")>
+    <InlineData(True, "unexpected error")>
+    Public Sub AFailedDownloadShowsTheErrorAndEndsAsAborted(ByVal drops As Boolean, ByVal told As String)
+        Dim target As String = Path.Combine(NewFolder(), "media.wav")
         Using server As New WebServer, app As New App
-            Dim saver As JalleRa.DownloadForm = Download(app, server.Address & "none.wav", target)
-            Assert.Contains("File doesn't exist", app.Dismiss("Error"))
+            If drops Then server.Files("/media.wav") = New Byte(300000) {}
+            server.Drops = drops
+            Dim saver As JalleRa.DownloadForm = Download(app, server.Address & "media.wav", target)
+            Assert.Contains(told, app.Dismiss("Error"))
             app.Dismiss("Aborted")
             Assert.False(File.Exists(target))
             saver.Invoke(Sub() saver.CloseButton.PerformClick())

@@ -104,6 +104,7 @@ Public Class TimeTests
     <Theory>
     <InlineData(3725.4, "1:02:05")>
     <InlineData(65, "1:05")>
+    <InlineData(119.6, "2:00")>
     <InlineData(45, "0:45")>
     <InlineData(0, "0:00")>
     Public Sub TheLabelsShowTimesWithoutLeadingZeros(ByVal seconds As Double, ByVal shown As String)

@@ -2,14 +2,15 @@ Imports System.Net
 Imports System.Threading
 
 ' A small HTTP server on 127.0.0.1 that serves the files it is given by their path; anything else
-' is not found. A slow server sends in small pieces with pauses.
+' is not found. A slow server sends in small pieces with pauses; a chunked one sends no length; a
+' dropping one sends the length and half of the file, then drops the connection.
 Public Class WebServer
     Implements IDisposable
 
     Private ReadOnly Listener As New HttpListener
     Public ReadOnly Address As String
     Public ReadOnly Files As New Dictionary(Of String, Byte())
-    Public Slow As Boolean
+    Public Slow, Chunked, Drops As Boolean
 
     Public Sub New()
         Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
@@ -33,13 +34,13 @@ Public Class WebServer
                     context.Response.Close()
                     Continue Do
                 End If
-                context.Response.ContentLength64 = body.Length
+                If Not Chunked Then context.Response.ContentLength64 = body.Length
                 Try
-                    For offset As Integer = 0 To body.Length - 1 Step 4096
+                    For offset As Integer = 0 To If(Drops, body.Length \ 2, body.Length - 1) Step 4096
                         context.Response.OutputStream.Write(body, offset, Math.Min(4096, body.Length - offset))
                         If Slow Then Thread.Sleep(20)
                     Next
-                    context.Response.Close()
+                    If Drops Then context.Response.Abort() Else context.Response.Close()
                 Catch ex As Exception
                     ' The client went away.
                 End Try
