@@ -147,9 +147,10 @@ ebu:        While StringToUse.StartsWith("0") = True
     Function ConvertToTime(ByVal Number As Double) As String
         ' 3725.4 seconds gives "01:02:05", and under an hour only minutes and seconds are shown. The
         ' seconds are rounded once, before the split, so 119.6 gives "02:00".
-        Dim hr As Integer = Math.Round(Number) \ 3600
-        Dim min As Integer = (Math.Round(Number) Mod 3600) \ 60
-        Dim sec As Integer = Math.Round(Number) Mod 60
+        Dim total As Double = Math.Round(Number)
+        Dim hr As Integer = total \ 3600
+        Dim min As Integer = (total Mod 3600) \ 60
+        Dim sec As Integer = total Mod 60
 
 
         If hr > 0 Then
