@@ -1,46 +1,46 @@
 Module AllFunctions
     Function ConvertHTML(ByVal strNewString As String) As String
         strNewString = System.IO.Path.GetFileNameWithoutExtension(MainForm.WMP.URL) 'Only gets the filename        
-        strNewString = strNewString.ToString.Replace("%20", " ")
-        strNewString = strNewString.ToString.Replace("%21", "!")
-        strNewString = strNewString.ToString.Replace("%23", "#")
-        strNewString = strNewString.ToString.Replace("%24", "$")
+        strNewString = strNewString.Replace("%20", " ")
+        strNewString = strNewString.Replace("%21", "!")
+        strNewString = strNewString.Replace("%23", "#")
+        strNewString = strNewString.Replace("%24", "$")
         ' Each code is replaced once, in this order, so "%2541" becomes "%41" and stays that way.
-        strNewString = strNewString.ToString.Replace("%25", "%")
-        strNewString = strNewString.ToString.Replace("%26", "&")
-        strNewString = strNewString.ToString.Replace("%27", "'")
-        strNewString = strNewString.ToString.Replace("%28", "(")
-        strNewString = strNewString.ToString.Replace("%29", ")")
-        strNewString = strNewString.ToString.Replace("%2A", "*")
-        strNewString = strNewString.ToString.Replace("%2B", "+")
-        strNewString = strNewString.ToString.Replace("%2C", ",")
-        strNewString = strNewString.ToString.Replace("%2E", ".")
-        strNewString = strNewString.ToString.Replace("%2F", "/")
-        strNewString = strNewString.ToString.Replace("%3A", ":")
-        strNewString = strNewString.ToString.Replace("%3B", ";")
-        strNewString = strNewString.ToString.Replace("%3C", "<")
-        strNewString = strNewString.ToString.Replace("%3D", "=")
-        strNewString = strNewString.ToString.Replace("%3E", ">")
-        strNewString = strNewString.ToString.Replace("%3F", "?")
-        strNewString = strNewString.ToString.Replace("%40", "@")
-        strNewString = strNewString.ToString.Replace("%5B", "[")
-        strNewString = strNewString.ToString.Replace("%5C", "\")
-        strNewString = strNewString.ToString.Replace("%5D", "]")
-        strNewString = strNewString.ToString.Replace("%5E", "^")
-        strNewString = strNewString.ToString.Replace("%5F", "_")
-        strNewString = strNewString.ToString.Replace("%60", "`")
-        strNewString = strNewString.ToString.Replace("%7B", "{")
-        strNewString = strNewString.ToString.Replace("%7C", "|")
-        strNewString = strNewString.ToString.Replace("%7D", "}")
-        strNewString = strNewString.ToString.Replace("%7E", "~")
+        strNewString = strNewString.Replace("%25", "%")
+        strNewString = strNewString.Replace("%26", "&")
+        strNewString = strNewString.Replace("%27", "'")
+        strNewString = strNewString.Replace("%28", "(")
+        strNewString = strNewString.Replace("%29", ")")
+        strNewString = strNewString.Replace("%2A", "*")
+        strNewString = strNewString.Replace("%2B", "+")
+        strNewString = strNewString.Replace("%2C", ",")
+        strNewString = strNewString.Replace("%2E", ".")
+        strNewString = strNewString.Replace("%2F", "/")
+        strNewString = strNewString.Replace("%3A", ":")
+        strNewString = strNewString.Replace("%3B", ";")
+        strNewString = strNewString.Replace("%3C", "<")
+        strNewString = strNewString.Replace("%3D", "=")
+        strNewString = strNewString.Replace("%3E", ">")
+        strNewString = strNewString.Replace("%3F", "?")
+        strNewString = strNewString.Replace("%40", "@")
+        strNewString = strNewString.Replace("%5B", "[")
+        strNewString = strNewString.Replace("%5C", "\")
+        strNewString = strNewString.Replace("%5D", "]")
+        strNewString = strNewString.Replace("%5E", "^")
+        strNewString = strNewString.Replace("%5F", "_")
+        strNewString = strNewString.Replace("%60", "`")
+        strNewString = strNewString.Replace("%7B", "{")
+        strNewString = strNewString.Replace("%7C", "|")
+        strNewString = strNewString.Replace("%7D", "}")
+        strNewString = strNewString.Replace("%7E", "~")
         ' This runs after the "%5F" step, so encoded underscores also end up as spaces.
-        strNewString = strNewString.ToString.Replace("_", " ")
+        strNewString = strNewString.Replace("_", " ")
         ' Dots become spaces only when the URL is an existing local file, so web addresses keep
         ' their dots.
-        If System.IO.File.Exists(MainForm.WMP.URL) = True Then strNewString = strNewString.ToString.Replace(".", " ")
-ebu:    If strNewString.EndsWith(" ") = True Then
+        If System.IO.File.Exists(MainForm.WMP.URL) = True Then strNewString = strNewString.Replace(".", " ")
+RemoveTrailingSpace: If strNewString.EndsWith(" ") = True Then
             strNewString = strNewString.Remove(strNewString.Length - 1, 1)
-            GoTo ebu
+            GoTo RemoveTrailingSpace
         End If
         Return strNewString
     End Function
@@ -118,9 +118,9 @@ ebu:    If strNewString.EndsWith(" ") = True Then
         If StringToUse.StartsWith("00") = False Then
 ' Text without a leading "00" loses all leading zeros and colons: "05:30" gives "5:30" and "0:45"
 ' gives "45".
-ebu:        While StringToUse.StartsWith("0") = True
+RemoveLeadingZero: While StringToUse.StartsWith("0") = True
                 StringToUse = StringToUse.Remove(0, 1)
-                GoTo ebu
+                GoTo RemoveLeadingZero
             End While
             While StringToUse.StartsWith(":") = True
                 StringToUse = StringToUse.Remove(0, 1)
@@ -138,7 +138,7 @@ ebu:        While StringToUse.StartsWith("0") = True
         ' The result can be up to MaxChar + 3 characters long because of the added "...".
         If strToUse.Length > MaxChar Then
             strToUse = strToUse.Remove(MaxChar, strToUse.Length - MaxChar)
-            Return CStr(strToUse) + "..."
+            Return strToUse + "..."
         Else
             Return strToUse
         End If
@@ -154,9 +154,9 @@ ebu:        While StringToUse.StartsWith("0") = True
 
 
         If hr > 0 Then
-            Return CStr(Format(hr, "00") + ":" + Format(min, "00") + ":" + Format(sec, "00"))
+            Return Format(hr, "00") + ":" + Format(min, "00") + ":" + Format(sec, "00")
         Else
-            Return CStr(Format(min, "00") + ":" + Format(sec, "00"))
+            Return Format(min, "00") + ":" + Format(sec, "00")
         End If
     End Function
 End Module
