@@ -60,14 +60,13 @@ Public Class DownloadForm
         Try
             Dim myRequest As HttpWebRequest
             Try
-                myRequest = WebRequest.Create(FileURL.ToString)
+                myRequest = WebRequest.Create(FileURL)
                 myResponse = myRequest.GetResponse
             Catch Exp As Exception
                 MessageBox.Show("An error occurred while downloading file. Possibly because:" & vbNewLine & "1. File doesn't exist" & vbNewLine & "2. Remote server error", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Dim DelegateDownloadComplete As New DownloadCompleteSafe(AddressOf DownloadComplete)
                 ' A failed request is reported as cancelled so the buttons are reset on the UI
                 ' thread.
-                Me.Invoke(DelegateDownloadComplete, True)
+                Me.Invoke(New DownloadCompleteSafe(AddressOf DownloadComplete), True)
                 Exit Sub
             End Try
             Dim totalLength As Long = myResponse.ContentLength
@@ -127,13 +126,11 @@ Public Class DownloadForm
             ' its partial file deleted here, and a failed one in the Catch below.
             If BackgroundWorker1.CancellationPending Then
                 File.Delete(whereToSave)
-                Dim DelegateDownloadComplete As New DownloadCompleteSafe(AddressOf DownloadComplete)
-                Me.Invoke(DelegateDownloadComplete, True)
+                Me.Invoke(New DownloadCompleteSafe(AddressOf DownloadComplete), True)
                 Exit Sub
             End If
 
-            Dim DelegateDownloadComplete2 As New DownloadCompleteSafe(AddressOf DownloadComplete)
-            Me.Invoke(DelegateDownloadComplete2, False)
+            Me.Invoke(New DownloadCompleteSafe(AddressOf DownloadComplete), False)
         Catch ex As Exception
             ' A file still open for writing is a part file: it is closed and deleted, as on a cancel.
             If writer IsNot Nothing AndAlso writer.CanWrite Then
@@ -159,7 +156,7 @@ Public Class DownloadForm
         End If
     End Sub
 
-    Private Sub mainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub DownloadForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         DownloadProgressBar.Value = 0
         DownloadBox.Text = "Pending..."
         SaveToBox.Text = "Pending..."
