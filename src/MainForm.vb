@@ -1063,7 +1063,7 @@ Partial Public Class MainForm
         VolumeBar_ValueChanged(Nothing, Nothing)
         UseDefaultMediaSizeToolStripMenuItem_CheckedChanged(Nothing, Nothing)
         UpdatePlayButton(Nothing, Nothing)
-        SeekButtons_EnabledChanged(Nothing, Nothing)
+        UpdateSeekButtons(Nothing, Nothing)
     End Sub
 
     Private Sub MainForm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -1271,7 +1271,7 @@ Partial Public Class MainForm
         MoveBy(-SeekStep)
     End Sub
 
-    Private Sub SeekButtons_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NextButton.EnabledChanged, PreviousButton.EnabledChanged, NextButton.MouseUp, PreviousButton.MouseUp
+    Private Sub UpdateSeekButtons(ByVal sender As Object, ByVal e As System.EventArgs) Handles NextButton.EnabledChanged, PreviousButton.EnabledChanged, NextButton.MouseUp, PreviousButton.MouseUp
         NextButton.Image = If(NextButton.Enabled, Gears.FEnabledImg.Image, Gears.FDisabledImg.Image)
         PreviousButton.Image = If(PreviousButton.Enabled, Gears.REnabledImg.Image, Gears.RDisabledImg.Image)
     End Sub
