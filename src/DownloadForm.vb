@@ -177,9 +177,11 @@ Public Class DownloadForm
         BackgroundWorker1.CancelAsync()
         BackgroundWorker1.Dispose()
         ' A running download is let end first, deleting its part file, as it still updates this form.
-        ' Its button stays disabled until DownloadComplete runs.
+        ' Its button stays disabled until DownloadComplete runs. The short sleep keeps the wait from
+        ' taking a whole processor while a read is stalled.
         Do While btnDownload.Enabled = False
             Application.DoEvents()
+            Threading.Thread.Sleep(10)
         Loop
         ' This is re-enabled so that FormClosing does not block the Close below.
         btnDownload.Enabled = True
